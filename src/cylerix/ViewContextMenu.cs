@@ -8,7 +8,7 @@ namespace cylerix
     /// Right-click menu whose three entries, in order, raise AddClicked, DeleteClicked and
     /// ModifyClicked.
     /// </summary>
-    class ViewContextMenu : ContextMenuStrip
+    public class ViewContextMenu : ContextMenuStrip
     {
         public event ElementOperationClickDelegate AddClicked;
         public event ElementOperationClickDelegate DeleteClicked;

@@ -9,7 +9,7 @@ namespace cylerix
     /// Toolbar with image-only add, delete and modify buttons, a separator, then three filter
     /// buttons of which exactly one is shown as checked.
     /// </summary>
-    class ViewToolStrip : ToolStrip
+    public class ViewToolStrip : ToolStrip
     {
         public event ElementOperationClickDelegate AddClicked;
         public event ElementOperationClickDelegate DeleteClicked;
