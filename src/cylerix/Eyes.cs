@@ -43,8 +43,7 @@ namespace cylerix
             {
                 // A missing name makes GetObject return null, and the cast passes that null
                 // through instead of throwing.
-                object obj2 = ResourceManager.GetObject("cillian", resourceCulture);
-                return (Bitmap) obj2;
+                return (Bitmap) ResourceManager.GetObject("cillian", resourceCulture);
             }
         }
 
@@ -52,8 +51,7 @@ namespace cylerix
         {
             get
             {
-                object obj2 = ResourceManager.GetObject("data", resourceCulture);
-                return (Bitmap) obj2;
+                return (Bitmap) ResourceManager.GetObject("data", resourceCulture);
             }
         }
 
@@ -68,8 +66,7 @@ namespace cylerix
                 {
                     // The base name must match the embedded resource's qualified name, or every
                     // lookup throws MissingManifestResourceException.
-                    ResourceManager manager = new ResourceManager("cylerix.Eyes", typeof(Eyes).Assembly);
-                    resourceMan = manager;
+                    resourceMan = new ResourceManager("cylerix.Eyes", typeof(Eyes).Assembly);
                 }
                 return resourceMan;
             }
@@ -79,8 +76,7 @@ namespace cylerix
         {
             get
             {
-                object obj2 = ResourceManager.GetObject("sauron", resourceCulture);
-                return (Bitmap) obj2;
+                return (Bitmap) ResourceManager.GetObject("sauron", resourceCulture);
             }
         }
 
@@ -88,8 +84,7 @@ namespace cylerix
         {
             get
             {
-                object obj2 = ResourceManager.GetObject("spidey", resourceCulture);
-                return (Bitmap) obj2;
+                return (Bitmap) ResourceManager.GetObject("spidey", resourceCulture);
             }
         }
 
@@ -97,8 +92,7 @@ namespace cylerix
         {
             get
             {
-                object obj2 = ResourceManager.GetObject("terminator", resourceCulture);
-                return (Bitmap) obj2;
+                return (Bitmap) ResourceManager.GetObject("terminator", resourceCulture);
             }
         }
 
@@ -106,8 +100,7 @@ namespace cylerix
         {
             get
             {
-                object obj2 = ResourceManager.GetObject("wolverine", resourceCulture);
-                return (Bitmap) obj2;
+                return (Bitmap) ResourceManager.GetObject("wolverine", resourceCulture);
             }
         }
     }

@@ -40,8 +40,7 @@ namespace cylerix.Properties
             {
                 if (object.ReferenceEquals(resourceMan, null))
                 {
-                    ResourceManager manager = new ResourceManager("cylerix.Properties.Resources", typeof(Resources).Assembly);
-                    resourceMan = manager;
+                    resourceMan = new ResourceManager("cylerix.Properties.Resources", typeof(Resources).Assembly);
                 }
                 return resourceMan;
             }
@@ -51,8 +50,7 @@ namespace cylerix.Properties
         {
             get
             {
-                object obj2 = ResourceManager.GetObject("new_1", resourceCulture);
-                return (Bitmap) obj2;
+                return (Bitmap) ResourceManager.GetObject("new_1", resourceCulture);
             }
         }
 
@@ -60,8 +58,7 @@ namespace cylerix.Properties
         {
             get
             {
-                object obj2 = ResourceManager.GetObject("new_2", resourceCulture);
-                return (Bitmap) obj2;
+                return (Bitmap) ResourceManager.GetObject("new_2", resourceCulture);
             }
         }
 
@@ -69,8 +66,7 @@ namespace cylerix.Properties
         {
             get
             {
-                object obj2 = ResourceManager.GetObject("new_4", resourceCulture);
-                return (Bitmap) obj2;
+                return (Bitmap) ResourceManager.GetObject("new_4", resourceCulture);
             }
         }
 
@@ -78,8 +74,7 @@ namespace cylerix.Properties
         {
             get
             {
-                object obj2 = ResourceManager.GetObject("new_5", resourceCulture);
-                return (Bitmap) obj2;
+                return (Bitmap) ResourceManager.GetObject("new_5", resourceCulture);
             }
         }
 
@@ -87,8 +82,7 @@ namespace cylerix.Properties
         {
             get
             {
-                object obj2 = ResourceManager.GetObject("new_6", resourceCulture);
-                return (Bitmap) obj2;
+                return (Bitmap) ResourceManager.GetObject("new_6", resourceCulture);
             }
         }
 
@@ -96,8 +90,7 @@ namespace cylerix.Properties
         {
             get
             {
-                object obj2 = ResourceManager.GetObject("new_7", resourceCulture);
-                return (Bitmap) obj2;
+                return (Bitmap) ResourceManager.GetObject("new_7", resourceCulture);
             }
         }
     }
