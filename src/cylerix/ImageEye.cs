@@ -88,8 +88,8 @@ namespace cylerix
         private void NextImage()
         {
             // Wraps from the last image (Wolverine, 5) back to Cillian (0).
-            if (innerColor == (ImageEyeColor)(images.Length - 1)) innerColor = (ImageEyeColor)(0);
-            else innerColor = (ImageEyeColor)(((int)innerColor) + 1);
+            if (innerColor == (ImageEyeColor)(images.Length - 1)) innerColor = ImageEyeColor.Cillian;
+            else innerColor = innerColor + 1;
 
             // Assigning through the property updates the picture and raises EyeColorChanged.
             EyeColor = innerColor;
